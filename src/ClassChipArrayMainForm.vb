@@ -33,7 +33,7 @@ Public Class ClassChipArrayMainForm
         opf.InitialDirectory = DataUnit.ProgramDataDir & "ChipPics\"
         If opf.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
-                DataUnit.Chips.Item(index).Pic = opf.FileName
+                DataUnit.Chips(index).Pic = opf.FileName
                 CType(List(index).Controls.Item(List(index).Controls.IndexOfKey("ChipPic")), PictureBox).ImageLocation = opf.FileName
                 CType(List(index).Controls.Item(List(index).Controls.IndexOfKey("LabelNoImage")), Label).Visible = False
             Catch ex As Exception

@@ -86,7 +86,7 @@ Public Class DataUnit
     Public Shared WarningTime As Integer
     Public Shared CurrentLevel As Integer
     Public Shared NumBlinds As Integer
-    Public Shared Blinds() As TBlind
+    Public Shared Blinds() As Global.BigSlick.TBlind
 
     Public Shared BuyinDollar As Integer
     Public Shared BuyinChips As Integer
@@ -109,7 +109,7 @@ Public Class DataUnit
     ''' The bound 9 gives ten fixed chip slots, indexes 0 to 9, so unlike the other arrays here it
     ''' needs no ReDim.
     ''' </summary>
-    Public Shared Chips(9) As TChip
+    Public Shared Chips(9) As Global.BigSlick.TChip
 
     ' Players
     Public Shared NumTables As Integer
@@ -119,6 +119,6 @@ Public Class DataUnit
     ''' throws. TPlayer is a structure, so edit Players(i) in place, because changing a copy leaves
     ''' the array untouched.
     ''' </summary>
-    Public Shared Players() As TPlayer
+    Public Shared Players() As Global.BigSlick.TPlayer
 
 End Class

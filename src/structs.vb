@@ -36,3 +36,11 @@ Public Structure TPlayer
     Dim Status As String
     Dim Rank As Integer
 End Structure
+
+''' <summary>
+''' The value TBlind.Break holds for a level followed by a break, as ClassBlindsArray.GetBreak
+''' returns it for a checked box.
+''' </summary>
+Public Enum TTypeBreak
+    ttBreak = 1
+End Enum
