@@ -4,10 +4,19 @@ Public Class FormRegister
 
     Private Sub FormRegister_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim m As New MD5CryptoServiceProvider()
-
         TextBoxSerialNumber.Text = ini.GetINIString(DataUnit.ProgramDataDir & "Reg\Reg.ini", "reg", "SerialNumber", "", 1024)
         TextBoxProductKey.Text = ini.GetINIString(DataUnit.ProgramDataDir & "Reg\Reg.ini", "reg", "ProductKey", "", 1024)
+
+        TextBoxMachineID.Text = GetMachineID()
+
+    End Sub
+
+    ''' <summary>
+    ''' The computer identification number: 32 uppercase hex digits built from WMI.
+    ''' </summary>
+    Public Shared Function GetMachineID() As String
+
+        Dim m As New MD5CryptoServiceProvider()
 
         Dim sUser As Object = ""
         Dim items As Object
@@ -75,9 +84,9 @@ Public Class FormRegister
             sUser += sHex
         Next
 
-        TextBoxMachineID.Text = sUser
+        Return sUser
 
-    End Sub
+    End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
