@@ -134,9 +134,7 @@ Partial Class FormMain
         Me.LabelBreak.Name = "LabelBreak"
         Me.LabelBreak.Size = New System.Drawing.Size(700, 24)
         Me.LabelBreak.TabIndex = 3
-        Me.LabelBreak.Text = "Break - press Start to go on"
         Me.LabelBreak.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.LabelBreak.Visible = False
         '
         'LabelBlinds
         '

@@ -188,7 +188,11 @@ Public Class FormMain
         Else
             LabelNext.Text = "Last level"
         End If
-        LabelBreak.Visible = OnBreak
+        If OnBreak Then
+            LabelBreak.Text = "Break - press Start to go on"
+        Else
+            LabelBreak.Text = ""
+        End If
     End Sub
 
     ''' <summary>
@@ -255,7 +259,8 @@ Public Class FormMain
     End Sub
 
     Private Sub PlaySound(ByVal FileName As String)
-        If FileName = "" Then Exit Sub
+        ' Under Mono a missing file fails on the player's own thread, out of reach of the Catch.
+        If FileName = "" OrElse Not System.IO.File.Exists(FileName) Then Exit Sub
         Try
             My.Computer.Audio.Play(FileName, AudioPlayMode.Background)
         Catch ex As Exception
