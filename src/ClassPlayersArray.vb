@@ -327,7 +327,7 @@ Public Class ClassPlayersArray
         ' Four panels share each Top: indexes 0 to 3 get 0, and 4 to 7 get 390. For the sixth
         ' table, Count is 6 and 5 / 4 is 1.25, which truncates to 1, so Top is 390.
         panel.Top = Math.Truncate((Me.Count - 1) / 4) * 390
-        panel.Left = (Me.Count - 1) Mod 4 * 270
+        panel.Left = ((Me.Count - 1) Mod 4) * 270
         ' The one-based table number, matching the Tags given to the caption and buttons below.
         panel.Tag = Me.Count
         panel.Visible = True

@@ -128,6 +128,8 @@ Public Class FormsTests
         Assert.Equal("1. Ann", PanelAt(Players.PanelScroll, 1).Controls("PlayerLabel1").Text)
         Assert.Equal("2. Bob", PanelAt(Players.PanelScroll, 1).Controls("PlayerLabel2").Text)
         Assert.Equal("1. Cy", PanelAt(Players.PanelScroll, 2).Controls("PlayerLabel1").Text)
+        ' Tables stand side by side, four to a row.
+        Assert.Equal(270, PanelAt(Players.PanelScroll, 2).Left)
         Assert.Equal("$60", Players.TextBoxBuyIn.Text)
         Players.Close()
 
