@@ -49,7 +49,7 @@ Public Class FormMain
 
     Private Sub FormMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' "Try Demo" goes on in demo; "Register" runs RunRegister.
-        If Not IsItRegistered() Then ShowRegisterDialog()
+        If Not IsItRegistered() Then ShowForm(New FormRegisterDialog)
     End Sub
 
     Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -127,35 +127,33 @@ Public Class FormMain
 
 #Region "Menu"
 
-    Private Sub MenuSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuSetup.Click
-        ' A fresh form each time, since every Load adds its panels.
-        Using NewForm As New FormBlinds
+    ''' <summary>
+    ''' Shows a fresh form each time, since every form's Load adds its panels.
+    ''' </summary>
+    Private Sub ShowForm(ByVal NewForm As Form)
+        Using NewForm
             NewForm.ShowDialog()
         End Using
+    End Sub
+
+    Private Sub MenuSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuSetup.Click
+        ShowForm(New FormBlinds)
     End Sub
 
     Private Sub MenuChips_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuChips.Click
-        Using NewForm As New FormChips
-            NewForm.ShowDialog()
-        End Using
+        ShowForm(New FormChips)
     End Sub
 
     Private Sub MenuPayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPayout.Click
-        Using NewForm As New FormPayout
-            NewForm.ShowDialog()
-        End Using
+        ShowForm(New FormPayout)
     End Sub
 
     Private Sub MenuPlayers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPlayers.Click
-        Using NewForm As New FormPlayers
-            NewForm.ShowDialog()
-        End Using
+        ShowForm(New FormPlayers)
     End Sub
 
     Private Sub MenuPreferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPreferences.Click
-        Using NewForm As New FormPreferences
-            NewForm.ShowDialog()
-        End Using
+        ShowForm(New FormPreferences)
     End Sub
 
     Private Sub MenuRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuRegister.Click
@@ -163,9 +161,7 @@ Public Class FormMain
     End Sub
 
     Private Sub MenuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuAbout.Click
-        Using NewForm As New AboutBox
-            NewForm.ShowDialog()
-        End Using
+        ShowForm(New AboutBox)
     End Sub
 
 #End Region
@@ -246,7 +242,7 @@ Public Class FormMain
             CurrentLevelSetup()
         Else
             ' The demo does not start the timer.
-            ShowRegisterDialog()
+            ShowForm(New FormRegisterDialog)
         End If
     End Sub
 
@@ -499,7 +495,7 @@ Public Class FormMain
             SaveTournament()
         Else
             ' The demo does not save tournaments.
-            ShowRegisterDialog()
+            ShowForm(New FormRegisterDialog)
         End If
     End Sub
 
@@ -522,15 +518,7 @@ Public Class FormMain
     End Function
 
     Public Sub RunRegister()
-        Using NewForm As New FormRegister
-            NewForm.ShowDialog()
-        End Using
-    End Sub
-
-    Private Sub ShowRegisterDialog()
-        Using NewForm As New FormRegisterDialog
-            NewForm.ShowDialog()
-        End Using
+        ShowForm(New FormRegister)
     End Sub
 
 #End Region
