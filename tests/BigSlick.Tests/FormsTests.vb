@@ -98,10 +98,14 @@ Public Class FormsTests
         Assert.Equal(Color.LightGreen, Payout.TextBoxTotalPayout.BackColor)
         Payout.UpDownRake.Value = 10
         Payout.UDPrizeNum.Value = 3
+        ' 60% + 30% of the $90 left after the rake falls short of it.
+        CType(PanelAt(Payout.PanelScroll, 2).Controls("UDPercent"), NumericUpDown).Value = 30
+        Assert.Equal("$81", Payout.TextBoxTotalPayout.Text)
+        Assert.Equal(Color.Red, Payout.TextBoxTotalPayout.BackColor)
         Payout.Close()
 
         Assert.Equal(3, DataUnit.NumPrizes)
-        Assert.Equal({60, 40, 0}, DataUnit.Prizes.Take(3).ToArray)
+        Assert.Equal({60, 30, 0}, DataUnit.Prizes.Take(3).ToArray)
         Assert.Equal(10, DataUnit.Rake)
     End Sub
 
