@@ -8,6 +8,10 @@ Public Class RegistrationTests
         DataUnit.ProgramDataDir = TestFolder.Make() & "/"
         Dim Main As New FormMain
         Assert.False(Main.IsItRegistered)
+        Dim About As New AboutBox
+        About.Show()
+        Assert.True(About.LinkLabelRegister.Visible)
+        About.Close()
 
         Dim Register As New FormRegister
         Register.Show()
