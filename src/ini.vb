@@ -39,8 +39,8 @@ Public Module ini
             If Folder <> "" Then System.IO.Directory.CreateDirectory(Folder)
         End If
 
-        Dim SectionIndex As Integer = FindSection(Lines.ToArray, Section)
-        Dim KeyIndex As Integer = FindKey(Lines.ToArray, SectionIndex, Key)
+        Dim SectionIndex As Integer = FindSection(Lines, Section)
+        Dim KeyIndex As Integer = FindKey(Lines, SectionIndex, Key)
         If KeyIndex >= 0 Then
             Lines(KeyIndex) = Key & "=" & Value
         ElseIf SectionIndex >= 0 Then
@@ -69,8 +69,8 @@ Public Module ini
     ''' <summary>
     ''' Returns the index of the [Section] line, or -1.
     ''' </summary>
-    Private Function FindSection(ByVal Lines() As String, ByVal Section As String) As Integer
-        For I As Integer = 0 To Lines.Length - 1
+    Private Function FindSection(ByVal Lines As IList(Of String), ByVal Section As String) As Integer
+        For I As Integer = 0 To Lines.Count - 1
             If IsSection(Lines(I)) AndAlso String.Equals(Lines(I).Trim.Trim("["c, "]"c).Trim, Section.Trim, StringComparison.OrdinalIgnoreCase) Then Return I
         Next
         Return -1
@@ -79,9 +79,9 @@ Public Module ini
     ''' <summary>
     ''' Returns the index of the Key=... line inside the section that starts at SectionIndex, or -1.
     ''' </summary>
-    Private Function FindKey(ByVal Lines() As String, ByVal SectionIndex As Integer, ByVal Key As String) As Integer
+    Private Function FindKey(ByVal Lines As IList(Of String), ByVal SectionIndex As Integer, ByVal Key As String) As Integer
         If SectionIndex < 0 Then Return -1
-        For I As Integer = SectionIndex + 1 To Lines.Length - 1
+        For I As Integer = SectionIndex + 1 To Lines.Count - 1
             If IsSection(Lines(I)) Then Exit For
             If Lines(I).Contains("=") AndAlso String.Equals(Lines(I).Substring(0, Lines(I).IndexOf("=")).Trim, Key.Trim, StringComparison.OrdinalIgnoreCase) Then Return I
         Next
