@@ -504,8 +504,8 @@ Public Class FormMain
 #Region "Registration"
 
     ''' <summary>
-    ''' True only when Reg.ini holds a serial number and the product key that the registration page
-    ''' issues for this machine's ID and that serial.
+    ''' True only when Reg.ini holds a serial number and a product key equal to the first 16 hex
+    ''' digits of the MD5 of this machine's ID and that serial.
     ''' </summary>
     Public Function IsItRegistered() As Boolean
         Dim SerialNumber As String = ini.GetINIString(DataUnit.ProgramDataDir & "Reg\Reg.ini", "reg", "SerialNumber", "", 1024)
@@ -514,7 +514,7 @@ Public Class FormMain
 
         Dim m As New System.Security.Cryptography.MD5CryptoServiceProvider()
         Dim bHash As Byte() = m.ComputeHash(System.Text.Encoding.ASCII.GetBytes(FormRegister.GetMachineID() & SerialNumber))
-        Return ProductKey = BitConverter.ToString(bHash).Replace("-", "")
+        Return ProductKey = BitConverter.ToString(bHash).Replace("-", "").Substring(0, 16)
     End Function
 
     Public Sub RunRegister()

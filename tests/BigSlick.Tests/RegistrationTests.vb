@@ -18,11 +18,11 @@ Public Class RegistrationTests
         Assert.Matches("^[0-9A-F]{32}$", Register.TextBoxMachineID.Text)
         Assert.Equal(FormRegister.GetMachineID(), Register.TextBoxMachineID.Text)
         Register.TextBoxSerialNumber.Text = " ab12 "
-        Register.TextBoxProductKey.Text = "ff00"
+        Register.TextBoxProductKey.Text = "0123456789abcdef"
         Register.Close()
 
         Assert.Equal("AB12", ini.GetINIString(DataUnit.ProgramDataDir & "Reg\Reg.ini", "reg", "SerialNumber", "", 1024))
-        Assert.Equal("FF00", ini.GetINIString(DataUnit.ProgramDataDir & "Reg\Reg.ini", "reg", "ProductKey", "", 1024))
+        Assert.Equal("0123456789ABCDEF", ini.GetINIString(DataUnit.ProgramDataDir & "Reg\Reg.ini", "reg", "ProductKey", "", 1024))
         Assert.False(Main.IsItRegistered)
     End Sub
 
