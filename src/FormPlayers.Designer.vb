@@ -42,6 +42,7 @@ Partial Class FormPlayers
         Me.ColumnRank = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ColumnSeat = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ColumnID = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.ColumnCountry = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ButtonRemovePlayer = New System.Windows.Forms.Button
         Me.ButtonAddPlayer = New System.Windows.Forms.Button
         Me.PanelScrollHolder = New System.Windows.Forms.Panel
@@ -129,7 +130,7 @@ Partial Class FormPlayers
         Me.GridGamePlayers.AllowUserToResizeRows = False
         Me.GridGamePlayers.BackgroundColor = System.Drawing.Color.White
         Me.GridGamePlayers.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.GridGamePlayers.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnPlayers, Me.ColumnPhone, Me.ColumnCell, Me.ColumnEmail, Me.ColumnStreet, Me.ColumnCity, Me.ColumnProv, Me.ColumnPostal, Me.ColumnTable, Me.ColumnBuyin, Me.ColumnRebuy, Me.ColumnAddon, Me.ColumnStatus, Me.ColumnRank, Me.ColumnSeat, Me.ColumnID})
+        Me.GridGamePlayers.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnPlayers, Me.ColumnPhone, Me.ColumnCell, Me.ColumnEmail, Me.ColumnStreet, Me.ColumnCity, Me.ColumnProv, Me.ColumnPostal, Me.ColumnTable, Me.ColumnBuyin, Me.ColumnRebuy, Me.ColumnAddon, Me.ColumnStatus, Me.ColumnRank, Me.ColumnSeat, Me.ColumnID, Me.ColumnCountry})
         Me.GridGamePlayers.Location = New System.Drawing.Point(412, 25)
         Me.GridGamePlayers.MultiSelect = False
         Me.GridGamePlayers.Name = "GridGamePlayers"
@@ -244,6 +245,12 @@ Partial Class FormPlayers
         Me.ColumnID.HeaderText = "id"
         Me.ColumnID.Name = "ColumnID"
         Me.ColumnID.Visible = False
+        '
+        'ColumnCountry
+        '
+        Me.ColumnCountry.HeaderText = "Country"
+        Me.ColumnCountry.Name = "ColumnCountry"
+        Me.ColumnCountry.Visible = False
         '
         'ButtonRemovePlayer
         '
@@ -1000,4 +1007,5 @@ Partial Class FormPlayers
     Friend WithEvents ColumnRank As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColumnSeat As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ColumnID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColumnCountry As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class

@@ -116,7 +116,8 @@ Public Class FormPlayers
             DataUnit.Players(I).Street = CStr(Me.GridGamePlayers.Rows(I).Cells(4).Value)
             DataUnit.Players(I).City = CStr(Me.GridGamePlayers.Rows(I).Cells(5).Value)
             DataUnit.Players(I).Prov = CStr(Me.GridGamePlayers.Rows(I).Cells(6).Value)
-            DataUnit.Players(I).Country = CStr(Me.GridGamePlayers.Rows(I).Cells(7).Value)
+            DataUnit.Players(I).Postal = CStr(Me.GridGamePlayers.Rows(I).Cells(7).Value)
+            DataUnit.Players(I).Country = CStr(Me.GridGamePlayers.Rows(I).Cells(16).Value)
             ' CInt and CBool turn a cell still holding Nothing into 0 or False. The table cell may
             ' hold either a string or an Integer.
             DataUnit.Players(I).TableNum = CInt(Me.GridGamePlayers.Rows(I).Cells(8).Value)
@@ -149,6 +150,7 @@ Public Class FormPlayers
         'Redim array (size of number of players) for players in all players rod
         IPlayer = 0 'valid player index
         ' When the setting is missing, -1 gives an empty array and the loop below does not run.
+        ' After the loop the array is cut to the named players.
         LastPlayerNumber = ini.GetINIInt(DataUnit.FilePlayersINI, "general", "LastPlayerNumber", -1, 1024)
         ReDim Me.AllPlayersArray(LastPlayerNumber)
 
@@ -182,6 +184,7 @@ Public Class FormPlayers
 
             End If
         Next
+        ReDim Preserve Me.AllPlayersArray(IPlayer - 1)
 
         'Add players to all players list box grid (sort by name)
         Me.ListBoxAllPlayers.Items.Clear()
@@ -391,7 +394,8 @@ Public Class FormPlayers
             Me.GridGamePlayers.Rows(J).Cells(4).Value = DataUnit.Players(I).Street
             Me.GridGamePlayers.Rows(J).Cells(5).Value = DataUnit.Players(I).City
             Me.GridGamePlayers.Rows(J).Cells(6).Value = DataUnit.Players(I).Prov
-            Me.GridGamePlayers.Rows(J).Cells(7).Value = DataUnit.Players(I).Country
+            Me.GridGamePlayers.Rows(J).Cells(7).Value = DataUnit.Players(I).Postal
+            Me.GridGamePlayers.Rows(J).Cells(16).Value = DataUnit.Players(I).Country
             ' The table is stored as a string, the same form a typed entry takes.
             Me.GridGamePlayers.Rows(J).Cells(8).Value = Convert.ToString(DataUnit.Players(I).TableNum)
             Me.GridGamePlayers.Rows(J).Cells(9).Value = DataUnit.Players(I).Buyin
@@ -421,7 +425,8 @@ Public Class FormPlayers
             Me.GridGamePlayers.Rows(J).Cells(4).Value = Me.AllPlayersArray(I).Street
             Me.GridGamePlayers.Rows(J).Cells(5).Value = Me.AllPlayersArray(I).City
             Me.GridGamePlayers.Rows(J).Cells(6).Value = Me.AllPlayersArray(I).Prov
-            Me.GridGamePlayers.Rows(J).Cells(7).Value = Me.AllPlayersArray(I).Country
+            Me.GridGamePlayers.Rows(J).Cells(7).Value = Me.AllPlayersArray(I).Postal
+            Me.GridGamePlayers.Rows(J).Cells(16).Value = Me.AllPlayersArray(I).Country
             'default other information
             Me.GridGamePlayers.Rows(J).Cells(8).Value = 0      'Table
             Me.GridGamePlayers.Rows(J).Cells(12).Value = "In"  'Status
@@ -550,8 +555,8 @@ Public Class FormPlayers
             Else
                 Me.ZeroSeatAndAdjust(e.RowIndex)
             End If
-            'make sure value of changed row is 0 if decimal entered
-            Me.GridGamePlayers.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = System.Convert.ToString(System.Convert.ToInt64(Me.GridGamePlayers.Rows(e.RowIndex).Cells(e.ColumnIndex).Value))
+            'make the table of the changed row whole if a decimal was entered, truncated as in ValidTable
+            Me.GridGamePlayers.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = System.Convert.ToString(Math.Truncate(System.Convert.ToDecimal(Me.GridGamePlayers.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)))
         End If
 
         ' Any edit from the table column onward redraws the table panels.
@@ -854,9 +859,9 @@ Public Class FormPlayers
 
             RowX = CType(x, DataGridViewRow)
             RowY = CType(y, DataGridViewRow)
-            CompareResult = String.Compare(CStr(RowX.Cells(8).Value.ToString()), CStr(RowY.Cells(8).Value.ToString()))
+            CompareResult = CInt(RowX.Cells(8).Value).CompareTo(CInt(RowY.Cells(8).Value))
             If CompareResult = 0 Then
-                CompareResult = String.Compare(CStr(RowX.Cells(14).Value.ToString()), CStr(RowY.Cells(14).Value.ToString()))
+                CompareResult = CInt(RowX.Cells(14).Value).CompareTo(CInt(RowY.Cells(14).Value))
             End If
 
             Return CompareResult * 1

@@ -109,20 +109,30 @@ Public Class FormsTests
         Assert.Equal(10, DataUnit.Rake)
     End Sub
 
+    ''' <summary>
+    ''' Raises one of the grid's events as the grid itself does.
+    ''' </summary>
+    Private Sub Raise(ByVal Grid As DataGridView, ByVal OnEvent As String, ByVal Args As EventArgs)
+        GetType(DataGridView).GetMethod(OnEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {Args})
+    End Sub
+
     <Fact>
     Public Sub PlayersAreSeatedAtTheirTables()
         NewMain()
         DataUnit.BuyinDollar = 20
         DataUnit.NumTables = 2
-        DataUnit.NumPlayers = 3
-        ReDim DataUnit.Players(3)
+        DataUnit.NumPlayers = 4
+        ReDim DataUnit.Players(4)
         DataUnit.Players(0).Name = "Ann"
         DataUnit.Players(0).TableNum = 1
         DataUnit.Players(1).Name = "Bob"
         DataUnit.Players(1).TableNum = 1
         DataUnit.Players(2).Name = "Cy"
-        DataUnit.Players(2).TableNum = 2
-        For I As Integer = 0 To 2
+        DataUnit.Players(2).TableNum = 1
+        DataUnit.Players(3).Name = "Dee"
+        DataUnit.Players(3).TableNum = 1
+        DataUnit.Players(3).SeatNum = 10
+        For I As Integer = 0 To 3
             DataUnit.Players(I).Status = "In"
             DataUnit.Players(I).Buyin = True
         Next
@@ -131,23 +141,36 @@ Public Class FormsTests
         Players.Show()
         Assert.Equal("1. Ann", PanelAt(Players.PanelScroll, 1).Controls("PlayerLabel1").Text)
         Assert.Equal("2. Bob", PanelAt(Players.PanelScroll, 1).Controls("PlayerLabel2").Text)
-        Assert.Equal("1. Cy", PanelAt(Players.PanelScroll, 2).Controls("PlayerLabel1").Text)
+        Assert.Equal("3. Cy", PanelAt(Players.PanelScroll, 1).Controls("PlayerLabel3").Text)
         ' Tables stand side by side, four to a row.
         Assert.Equal(270, PanelAt(Players.PanelScroll, 2).Left)
-        Assert.Equal("$60", Players.TextBoxBuyIn.Text)
+        Assert.Equal("$80", Players.TextBoxBuyIn.Text)
+
+        ' A decimal table number is cut to a whole table.
+        Players.GridGamePlayers.Rows(2).Cells(8).Value = "2.7"
+        Raise(Players.GridGamePlayers, "OnCellValidated", New DataGridViewCellEventArgs(8, 2))
+        Assert.Equal("2", Players.GridGamePlayers.Rows(2).Cells(8).Value)
+        Assert.Equal("1. Cy", PanelAt(Players.PanelScroll, 2).Controls("PlayerLabel1").Text)
+        ' The Table header orders by table, then seat, as numbers.
+        Raise(Players.GridGamePlayers, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(8, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
         Players.Close()
 
         Assert.Equal(2, DataUnit.NumTables)
-        Assert.Equal({1, 2, 1}, DataUnit.Players.Take(3).Select(Function(P) P.SeatNum).ToArray)
+        Assert.Equal({"Ann", "Bob", "Dee", "Cy"}, DataUnit.Players.Take(4).Select(Function(P) P.Name).ToArray)
+        Assert.Equal({1, 1, 1, 2}, DataUnit.Players.Take(4).Select(Function(P) P.TableNum).ToArray)
+        Assert.Equal({1, 2, 10, 1}, DataUnit.Players.Take(4).Select(Function(P) P.SeatNum).ToArray)
     End Sub
 
     <Fact>
     Public Sub AvailablePlayersComeFromThePlayersFileAndJoinUnseated()
         NewMain()
-        ini.SetINIInt(DataUnit.FilePlayersINI, "general", "LastPlayerNumber", 1)
+        ini.SetINIInt(DataUnit.FilePlayersINI, "general", "LastPlayerNumber", 2)
         ini.SetINIString(DataUnit.FilePlayersINI, "player0000", "Name", "Zed")
-        ini.SetINIString(DataUnit.FilePlayersINI, "player0001", "Name", "Amy")
-        ini.SetINIString(DataUnit.FilePlayersINI, "player0001", "City", "Oslo")
+        ini.SetINIString(DataUnit.FilePlayersINI, "player0001", "Name", "")
+        ini.SetINIString(DataUnit.FilePlayersINI, "player0002", "Name", "Amy")
+        ini.SetINIString(DataUnit.FilePlayersINI, "player0002", "City", "Oslo")
+        ini.SetINIString(DataUnit.FilePlayersINI, "player0002", "Postal", "0150")
+        ini.SetINIString(DataUnit.FilePlayersINI, "player0002", "Country", "Norway")
 
         Dim Players As New FormPlayers
         Players.Show()
@@ -159,6 +182,8 @@ Public Class FormsTests
         Assert.Equal(1, DataUnit.NumPlayers)
         Assert.Equal("Amy", DataUnit.Players(0).Name)
         Assert.Equal("Oslo", DataUnit.Players(0).City)
+        Assert.Equal("0150", DataUnit.Players(0).Postal)
+        Assert.Equal("Norway", DataUnit.Players(0).Country)
         Assert.Equal(0, DataUnit.Players(0).TableNum)
         Assert.Equal("In", DataUnit.Players(0).Status)
     End Sub
