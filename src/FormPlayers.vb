@@ -280,8 +280,8 @@ Public Class FormPlayers
         frmEdit.ShowDialog()
 
         If frmEdit.DialogResult = DialogResult.OK Then
-            'Create new player section in -player.ini file.
-            Me.LastPlayerNumber = Me.LastPlayerNumber + 1
+            'Create new player section in -player.ini file, after the file's last section.
+            Me.LastPlayerNumber = ini.GetINIInt(DataUnit.FilePlayersINI, "general", "LastPlayerNumber", -1, 1024) + 1
             ini.SetINIInt(DataUnit.FilePlayersINI, "general", "LastPlayerNumber", Me.LastPlayerNumber)
             K = "player" & Me.LastPlayerNumber.ToString.PadLeft(4, "0")
 
