@@ -121,6 +121,7 @@ Public Class ClassChipArray
         ' Removes the last panel. On an empty list it only reports the total, which is then 0.
         If Me.Count > 0 Then
             HostForm.Controls.Remove(Me.Item(Me.Count - 1))
+            Me.Item(Me.Count - 1).Dispose()
             Me.List.RemoveAt(Me.Count - 1)
         End If
         RaiseEvent GotTotal(GetGrandTotal)
@@ -131,13 +132,17 @@ Public Class ClassChipArray
     ''' </summary>
     Public Overloads Sub Remove(Index As Integer)
         If Me.Count > Index - 1 Then
-            ' Panels after the removed one move one slot left and take their new 1-based position
-            ' as their Tag.
+            ' Panels after the removed one move one slot left, placed as AddNewChipPanel places
+            ' them, and they and their controls take their new 1-based position as their Tag.
             For counter As Integer = Index To Me.Count - 1
-                DirectCast(Me.List(counter), Panel).Left = 10 + (counter - 1) * 160
+                DirectCast(Me.List(counter), Panel).Left = 50 + (counter - 1) * 110
                 DirectCast(Me.List(counter), Panel).Tag = counter
+                For Each ctl As Control In DirectCast(Me.List(counter), Panel).Controls
+                    ctl.Tag = counter
+                Next
             Next
             HostForm.Controls.Remove(Me.Item(Index - 1))
+            Me.Item(Index - 1).Dispose()
             Me.List.RemoveAt(Index - 1)
             RaiseEvent GotTotal(GetGrandTotal)
         End If

@@ -512,10 +512,11 @@ Public Class FormPlayers
                     Next
                 End If
                 Me.GridGamePlayers.Rows(e.RowIndex).Cells(13).Value = 0
-            Else            'Out - change last rank to out (not need to check if last player is being changed to out)
-                ' GetNumPlayersOut already counts this row as "Out", so the first bust in a
-                ' 10-player field gets 10 - 1 + 1 = 10, the next 9, and so on. Ranks count down
-                ' from the field size.
+            ElseIf Me.GridGamePlayers.Rows(e.RowIndex).Cells(13).Value = 0 Then    'Out - change last rank to out (not need to check if last player is being changed to out)
+                ' Only a player not ranked yet is ranked, so leaving a busted player's status cell
+                ' keeps their rank. GetNumPlayersOut already counts this row as "Out", so the first
+                ' bust in a 10-player field gets 10 - 1 + 1 = 10, the next 9, and so on. Ranks count
+                ' down from the field size.
                 Me.GridGamePlayers.Rows(e.RowIndex).Cells(13).Value = Me.GridGamePlayers.Rows.Count - Me.GetNumPlayersOut + 1
                 K = 0
                 For J = 1 To Me.GridGamePlayers.Rows.Count

@@ -65,6 +65,14 @@ Public Class FormsTests
         CType(PanelAt(Chips, 3).Controls("UDChipValue"), NumericUpDown).Value = 100
         ' 5 x 20 + 25 x 10 + 100 x 10
         Assert.Equal("$1350", Chips.TextBoxGrandTotal.Text)
+        ' A chip taken from the middle hands its place to the next, whose boxes then total it.
+        Dim Strip As New ClassChipArray(New Form)
+        For I As Integer = 1 To 3
+            Strip.AddNewChipPanel(Chips.SamplePanel)
+        Next
+        Strip.Remove(2)
+        CType(Strip(1).Controls("UDChipValue"), NumericUpDown).Value = 7
+        Assert.Equal("$70", Strip(1).Controls("TextBoxTotal").Text)
         Chips.Close()
 
         Assert.Equal(3, DataUnit.NumChips)
@@ -153,12 +161,18 @@ Public Class FormsTests
         Assert.Equal("1. Cy", PanelAt(Players.PanelScroll, 2).Controls("PlayerLabel1").Text)
         ' The Table header orders by table, then seat, as numbers.
         Raise(Players.GridGamePlayers, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(8, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        ' Busts are ranked from the bottom; leaving a busted player's status cell keeps the rank.
+        For Each Row As Integer In {0, 1, 0}
+            Players.GridGamePlayers.Rows(Row).Cells(12).Value = "Out"
+            Raise(Players.GridGamePlayers, "OnCellValidated", New DataGridViewCellEventArgs(12, Row))
+        Next
         Players.Close()
 
         Assert.Equal(2, DataUnit.NumTables)
         Assert.Equal({"Ann", "Bob", "Dee", "Cy"}, DataUnit.Players.Take(4).Select(Function(P) P.Name).ToArray)
         Assert.Equal({1, 1, 1, 2}, DataUnit.Players.Take(4).Select(Function(P) P.TableNum).ToArray)
         Assert.Equal({1, 2, 10, 1}, DataUnit.Players.Take(4).Select(Function(P) P.SeatNum).ToArray)
+        Assert.Equal({4, 3, 0, 0}, DataUnit.Players.Take(4).Select(Function(P) P.Rank).ToArray)
     End Sub
 
     <Fact>
