@@ -173,10 +173,9 @@ Public Class FormBlinds
         Const txtAlert As String = "The blind time must be greater than the Warning time."
 
         'Verify that the Blind time is greater than the warning time
-        If UpDownBlindTime.Value < UpDownWarningTime.Value Then
+        If UpDownBlindTime.Value <= UpDownWarningTime.Value Then
             MessageBox.Show(txtAlert)
-            ' This keeps the form open, but the steps below still run on this close attempt. Equal
-            ' blind and warning times pass, since the test is strict.
+            ' This keeps the form open, but the steps below still run on this close attempt.
             e.Cancel = True
         End If
 

@@ -66,12 +66,13 @@ Public Class FormChips
             TempNumChips = udChipNum.Value
         End If
 
-        If TempNumChips > 1 Then
+        If TempNumChips >= 1 Then
             ' The limits are cleared first because Width is clamped to MinimumSize and
-            ' MaximumSize; the new width is then pinned as both limits.
+            ' MaximumSize; the new width is then pinned as both limits. One chip keeps the width
+            ' of two, which the grand total needs, as the form's own minimum gives it on Load.
             Me.MinimumSize = New Size(0, 0)
             Me.MaximumSize = New Size(3000, 3000)
-            Me.Width = 70 + (udChipNum.Value * 110)
+            Me.Width = 70 + (Math.Max(udChipNum.Value, 2) * 110)
             Me.MinimumSize = New Size(Me.Width, Me.Height)
             Me.MaximumSize = New Size(Me.Width, Me.Height)
         End If

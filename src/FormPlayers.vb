@@ -770,6 +770,8 @@ Public Class FormPlayers
         Dim PossibleSeats() As Integer
         Dim Loopint = 20
         Dim NumPossibilities As Integer
+        ' One generator for all passes: a new one each pass may take the same time seed.
+        Dim Random As New Random()
 
         ' Each pass seats one random unseated row at the table whose FindNextPlayerPos is the
         ' smallest non-zero value up to 20. The loop ends when no row has table 0 or when no table
@@ -804,7 +806,6 @@ Public Class FormPlayers
                 Next
 
                 'pick random seat in valid list and set player to table seat i
-                Dim Random As New Random()
                 Loopint = NumPossibilities
                 If Loopint <> 0 Then
                     I = Random.Next(0, Loopint)
@@ -890,10 +891,10 @@ Public Class FormPlayers
             If Me.AllPlayersArray(I).Prov <> "" Then StrCity = StrCity & Me.AllPlayersArray(I).Prov
             If StrCity <> "" And Me.AllPlayersArray(I).Country <> "" Then StrCity = StrCity & ", "
             If Me.AllPlayersArray(I).Country <> "" Then StrCity = StrCity & Me.AllPlayersArray(I).Country
-            StrPreview = StrPreview & "<tr><td>" & Me.AllPlayersArray(I).Name & "</td><td><i>Phone:</i></td><td>" & Me.AllPlayersArray(I).Phone & _
-                         "</td><td><i>Address:</i></td><td>" & Me.AllPlayersArray(I).Street & "</td></tr><tr><td>&nbsp;</td><td><i>Cell:</i></td><td>" & Me.AllPlayersArray(I).Cell & _
-                         "</td><td>&nbsp;</td><td>" & StrCity & "</td></tr><tr><td>&nbsp;</td><td><i>Email:</i></td><td>" & Me.AllPlayersArray(I).Email & "</td><td>&nbsp;</td><td>" & _
-                         Me.AllPlayersArray(I).Postal & "</td></tr><tr><td colSpan='5'><hr></td></tr>"
+            StrPreview = StrPreview & "<tr><td>" & System.Net.WebUtility.HtmlEncode(Me.AllPlayersArray(I).Name) & "</td><td><i>Phone:</i></td><td>" & System.Net.WebUtility.HtmlEncode(Me.AllPlayersArray(I).Phone) & _
+                         "</td><td><i>Address:</i></td><td>" & System.Net.WebUtility.HtmlEncode(Me.AllPlayersArray(I).Street) & "</td></tr><tr><td>&nbsp;</td><td><i>Cell:</i></td><td>" & System.Net.WebUtility.HtmlEncode(Me.AllPlayersArray(I).Cell) & _
+                         "</td><td>&nbsp;</td><td>" & System.Net.WebUtility.HtmlEncode(StrCity) & "</td></tr><tr><td>&nbsp;</td><td><i>Email:</i></td><td>" & System.Net.WebUtility.HtmlEncode(Me.AllPlayersArray(I).Email) & "</td><td>&nbsp;</td><td>" & _
+                         System.Net.WebUtility.HtmlEncode(Me.AllPlayersArray(I).Postal) & "</td></tr><tr><td colSpan='5'><hr></td></tr>"
         Next
         StrPreview = StrPreview & "</Table></body>"
         FrmPreview.Browser.DocumentText = StrPreview
@@ -923,12 +924,12 @@ Public Class FormPlayers
             If DataUnit.Players(I).Prov <> "" Then StrCity = StrCity & DataUnit.Players(I).Prov
             If StrCity <> "" And DataUnit.Players(I).Country <> "" Then StrCity = StrCity & ", "
             If DataUnit.Players(I).Country <> "" Then StrCity = StrCity & DataUnit.Players(I).Country
-            StrPreview = StrPreview & "<tr><td>" & DataUnit.Players(I).Name & "</td><td><i>Phone:</i></td><td>" & DataUnit.Players(I).Phone & _
-                         "</td><td><i>Address:</i></td><td>" & DataUnit.Players(I).Street & "</td></tr><tr><td>&nbsp;</td><td><i>Cell:</i></td><td>" & _
-                         DataUnit.Players(I).Cell & _
-                         "</td><td>&nbsp;</td><td>" & StrCity & "</td></tr><tr><td>&nbsp;</td><td><i>Email:</i></td><td>" & _
-                         DataUnit.Players(I).Email & "</td><td>&nbsp;</td><td>" & _
-                         DataUnit.Players(I).Postal & "</td></tr><tr><td colSpan='5'><hr></td></tr>"
+            StrPreview = StrPreview & "<tr><td>" & System.Net.WebUtility.HtmlEncode(DataUnit.Players(I).Name) & "</td><td><i>Phone:</i></td><td>" & System.Net.WebUtility.HtmlEncode(DataUnit.Players(I).Phone) & _
+                         "</td><td><i>Address:</i></td><td>" & System.Net.WebUtility.HtmlEncode(DataUnit.Players(I).Street) & "</td></tr><tr><td>&nbsp;</td><td><i>Cell:</i></td><td>" & _
+                         System.Net.WebUtility.HtmlEncode(DataUnit.Players(I).Cell) & _
+                         "</td><td>&nbsp;</td><td>" & System.Net.WebUtility.HtmlEncode(StrCity) & "</td></tr><tr><td>&nbsp;</td><td><i>Email:</i></td><td>" & _
+                         System.Net.WebUtility.HtmlEncode(DataUnit.Players(I).Email) & "</td><td>&nbsp;</td><td>" & _
+                         System.Net.WebUtility.HtmlEncode(DataUnit.Players(I).Postal) & "</td></tr><tr><td colSpan='5'><hr></td></tr>"
         Next
         StrPreview = StrPreview & "</Table></body>"
 
@@ -963,7 +964,7 @@ Public Class FormPlayers
                 If Me.GridGamePlayers.Rows(K).Cells(8).Value = I + 1 Then
                     J = J + 1
                     ReDim Preserve StrArrSeats(J)
-                    StrArrSeats(J) = Me.GridGamePlayers.Rows(K).Cells(14).Value & ". " & Me.GridGamePlayers.Rows(K).Cells(0).Value
+                    StrArrSeats(J) = Me.GridGamePlayers.Rows(K).Cells(14).Value & ". " & System.Net.WebUtility.HtmlEncode(Me.GridGamePlayers.Rows(K).Cells(0).Value)
                 End If
             Next
             StrPreview = StrPreview & "<H2>Table " & I + 1 & "</h2>"
@@ -998,10 +999,10 @@ Public Class FormPlayers
         For I = 0 To Me.GridGamePlayers.Rows.Count - 1
             If Me.GridGamePlayers.Rows(I).Cells(13).Value = 0 Then
                 StrPreview = StrPreview & "<tr><td>Not placed</td><td>" & _
-                             Me.GridGamePlayers.Rows(I).Cells(0).Value & "</td></tr>"
+                             System.Net.WebUtility.HtmlEncode(Me.GridGamePlayers.Rows(I).Cells(0).Value) & "</td></tr>"
             Else
                 StrPreview = StrPreview & "<tr><td>#" & Me.GridGamePlayers.Rows(I).Cells(13).Value & "</td><td>" & _
-                             Me.GridGamePlayers.Rows(I).Cells(0).Value & "</td></tr>"
+                             System.Net.WebUtility.HtmlEncode(Me.GridGamePlayers.Rows(I).Cells(0).Value) & "</td></tr>"
             End If
         Next
         StrPreview = StrPreview & "</Table></body>"

@@ -66,11 +66,13 @@ Public Class FormPreferences
 
         If OpenFileDialog_Pic.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
-                ' The path is stored before the image is read, so it stays set even when FromFile
-                ' fails.
+                ' The image is read before the path is stored, so a file FromFile cannot read
+                ' leaves the setting as it was. Image.FromFile keeps the file open while the image
+                ' is in use, so the picture it replaces is disposed.
+                Dim OldImage As Image = FormMain.BackgroundImage
+                FormMain.BackgroundImage = System.Drawing.Image.FromFile(OpenFileDialog_Pic.FileName)
                 DataUnit.FileBackgroundPic = OpenFileDialog_Pic.FileName
-                ' Image.FromFile keeps the file open while the image is in use.
-                FormMain.BackgroundImage = System.Drawing.Image.FromFile(DataUnit.FileBackgroundPic)
+                If OldImage IsNot Nothing Then OldImage.Dispose()
                 FormMain.Refresh()
             Catch ex As Exception
                 MessageBox.Show("Cannot read file from disk. Original error: " & ex.Message)
@@ -81,6 +83,7 @@ Public Class FormPreferences
     Private Sub ButtonClearBackground_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClearBackground.Click
 
         DataUnit.FileBackgroundPic = ""
+        If FormMain.BackgroundImage IsNot Nothing Then FormMain.BackgroundImage.Dispose()
         FormMain.BackgroundImage = Nothing
         FormMain.Refresh()
 
