@@ -162,6 +162,7 @@ Public Class ClassBlindsArray
 			' The control is taken from the list before List.RemoveAt. After the removal, the same
 			' index names the following panel.
 			HostPanel.Controls.Remove(DirectCast(Item(index), Control))
+			Item(index).Dispose()
 			List.RemoveAt(index)
 		End If
 

@@ -66,6 +66,7 @@ Public Class ClassChipArray
                 MessageBox.Show("Cannot read file from disk. Original error: " & ex.Message)
             End Try
         End If
+        ofd.Dispose()
     End Sub
 
     Public Sub CalcChipTotal(index As Integer)

@@ -40,6 +40,7 @@ Public Class ClassChipArrayMainForm
                 MessageBox.Show("Cannot read file from disk. Original error: " & ex.Message)
             End Try
         End If
+        opf.Dispose()
     End Sub
 
     Public Sub SetValue(ByVal index As Integer, ByVal val As String)
@@ -74,6 +75,7 @@ Public Class ClassChipArrayMainForm
             ' The panel is taken off the host while Item can still reach it, before it leaves the
             ' list.
             HostPanel.Controls.Remove(Me.Item(MyBase.Count - 1))
+            Me.Item(MyBase.Count - 1).Dispose()
             List.RemoveAt(Count - 1)
         End If
     End Sub

@@ -109,6 +109,7 @@ Public Class ClassPayoutArray
             ' Detach from the host before RemoveAt, while Count - 1 still refers to the last
             ' panel.
             HostPanel.Controls.Remove(Me.Item(Count - 1))
+            Me.Item(Count - 1).Dispose()
             List.RemoveAt(Count - 1)
         End If
         RaiseEvent GotTotal(GetGrandTotal(), GetPercentTotal())

@@ -249,6 +249,7 @@ Public Class ClassPlayersArray
                 ' panel here. Once RemoveAt runs, Count has dropped and the same expression points
                 ' at the previous table.
                 Me.HostPanel.Controls.Remove(Me.Item(Me.Count - 1))
+                Me.Item(Me.Count - 1).Dispose()
                 Me.List.RemoveAt(Me.Count - 1)
                 ' Re-run so the new last panel gets its Add and Sub buttons back.
                 Me.SetupButtons()

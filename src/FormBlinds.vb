@@ -209,7 +209,6 @@ Public Class FormBlinds
 
         'Setup the report form
         NewForm = New FormReportPreview
-        NewForm = New FormReportPreview
         NewForm.Text = "Big Slick Pro - Setup Report"
 
         ' The report reads DataUnit rather than the controls, which is why RememberInfo runs
@@ -260,7 +259,8 @@ Public Class FormBlinds
 
         'Show the results
         NewForm.Browser.DocumentText = sHTML
-        ' This blocks until the preview window is closed.
+        ' This blocks until the preview window is closed, which does not dispose it.
         NewForm.ShowDialog()
+        NewForm.Dispose()
     End Sub
 End Class

@@ -877,8 +877,6 @@ Public Class FormPlayers
         Dim StrCity As String
 
         FrmPreview = New FormReportPreview
-
-        FrmPreview = New FormReportPreview
         FrmPreview.Text = "Big Slick Pro - Available Players Contact List"
         StrPreview = "<head><title>Big Slick Pro - Available Players Contact List</title></head>" & _
                      "<body><H1><font face='Bookman Old Style' color='#C68E17'><i>Big Slick Pro</i></font></H1><H2><font color='#827839'><i>Available Players Contact List</i></font></H2><br>"
@@ -899,6 +897,7 @@ Public Class FormPlayers
         StrPreview = StrPreview & "</Table></body>"
         FrmPreview.Browser.DocumentText = StrPreview
         FrmPreview.ShowDialog()
+        FrmPreview.Dispose()
     End Sub
 
     Private Sub ButtonReportTournPlayers_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonReportTournPlayers.Click
@@ -910,7 +909,6 @@ Public Class FormPlayers
         ' DataUnit.Players is refreshed from the grid so the report matches the screen.
         RememberInfo()
 
-        FrmPreview = New FormReportPreview
         FrmPreview = New FormReportPreview
         FrmPreview.Text = "Big Slick Pro - Tournament Players Contact List"
         StrPreview = "<head><title>Big Slick Pro - Tournament Players Contact List</title></head><body><H1><font face='Bookman Old Style' color='#C68E17'><i>Big Slick Pro</i></font></H1><H2><font color='#827839'><i>Tournament Players Contact List</i></font></H2>" & _
@@ -935,6 +933,7 @@ Public Class FormPlayers
 
         FrmPreview.Browser.DocumentText = StrPreview
         FrmPreview.ShowDialog()
+        FrmPreview.Dispose()
     End Sub
 
     Private Sub ButtonSeating_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSeating.Click
@@ -950,7 +949,6 @@ Public Class FormPlayers
         Me.GridGamePlayers.Sort(New RowComparer())
         RememberInfo()
 
-        FrmPreview = New FormReportPreview
         FrmPreview = New FormReportPreview
         FrmPreview.Text = "Big Slick Pro - Tournament Seating Report"
         ReDim StrArrSeats(0)
@@ -976,6 +974,7 @@ Public Class FormPlayers
         StrPreview = StrPreview & "</body>"
         FrmPreview.Browser.DocumentText = StrPreview
         FrmPreview.ShowDialog()
+        FrmPreview.Dispose()
     End Sub
 
     Private Sub ButtonReportStandings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonReportStandings.Click
@@ -987,7 +986,6 @@ Public Class FormPlayers
         Me.GridGamePlayers.Sort(Me.GridGamePlayers.Columns(13), System.ComponentModel.ListSortDirection.Ascending)
         RememberInfo()
 
-        FrmPreview = New FormReportPreview
         FrmPreview = New FormReportPreview
         FrmPreview.Text = "Big Slick Pro - Tournament Standings Report"
         StrPreview = "<head><title>Big Slick Pro - Tournament Standings Report</title></head><body><H1><font face='Bookman Old Style' color='#C68E17'><i>Big Slick Pro</i></font></H1><H2><font color='#827839'><i>Tournament Standings Report</i></font></H2>" & _
@@ -1009,6 +1007,7 @@ Public Class FormPlayers
 
         FrmPreview.Browser.DocumentText = StrPreview
         FrmPreview.ShowDialog()
+        FrmPreview.Dispose()
     End Sub
 
 End Class
