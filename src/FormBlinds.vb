@@ -126,11 +126,11 @@ Public Class FormBlinds
     ''' Adding or removing a level panel changes how many rows there are, so the scroll area is
     ''' resized.
     ''' </summary>
-    Private Sub MyControlArray_BlindNumChange(ByVal Numtables As Integer) Handles MyControlArray.BlindNumChange
+    Private Sub MyControlArray_BlindNumChange(ByVal NewCount As Integer) Handles MyControlArray.BlindNumChange
         SetupScrollBox()
     End Sub
 
-    Private Sub VScrollBar1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles VScrollBar.Scroll
+    Private Sub VScrollBar_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles VScrollBar.Scroll
         ' The panel moves up by the scroll value, so the rows below the holder's visible area come
         ' into view.
         PanelScroll.Top = VScrollBar.Value * -1

@@ -11,7 +11,7 @@ Public Class FormChips
         MyControlArray = New ClassChipArray(Me)
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FormChips_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim Cntrl As Object
         For Each Cntrl In Me.Controls
             If TypeName(Cntrl) = "Label" Then

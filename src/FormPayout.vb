@@ -106,7 +106,7 @@ Public Class FormPayout
         VScrollBar.Maximum = PanelScroll.Height
     End Sub
 
-    Private Sub UpDownUpDownAdditionalPrizes_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpDownAdditionalPrizes.ValueChanged
+    Private Sub UpDownAdditionalPrizes_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpDownAdditionalPrizes.ValueChanged
         MyControlArray.PrizePool = CDec(TotalPrizePool) + UpDownAdditionalPrizes.Value - UpDownRake.Value
         MyControlArray.CalcAllPayouts()
     End Sub

@@ -86,7 +86,7 @@ Public Class FormPlayers
         Me.VScrollBar.Maximum = Me.PanelScroll.Height
     End Sub
 
-    Private Sub VScrollBar1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles VScrollBar.Scroll
+    Private Sub VScrollBar_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles VScrollBar.Scroll
         Me.PanelScroll.Top = -Me.VScrollBar.Value
     End Sub
 
@@ -416,7 +416,7 @@ Public Class FormPlayers
 
         I = Me.FindAvailablePlayerArrayIndex
         'check if player is already in tournament here
-        If Not Me.IsPlayerInTorunament(Me.AllPlayersArray(I).Name) Then
+        If Not Me.IsPlayerInTournament(Me.AllPlayersArray(I).Name) Then
             J = Me.GridGamePlayers.Rows.Add()
             Me.GridGamePlayers.Rows(J).Cells(0).Value = Me.AllPlayersArray(I).Name
             Me.GridGamePlayers.Rows(J).Cells(1).Value = Me.AllPlayersArray(I).Phone
@@ -480,7 +480,7 @@ Public Class FormPlayers
         End If
     End Sub
 
-    Private Function IsPlayerInTorunament(ByVal Name As String) As Boolean
+    Private Function IsPlayerInTournament(ByVal Name As String) As Boolean
         Dim I As Integer
 
         For I = 1 To Me.GridGamePlayers.Rows.Count

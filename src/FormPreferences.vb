@@ -98,7 +98,7 @@ Public Class FormPreferences
         FormMain.Refresh()
     End Sub
 
-    Private Sub ButtonBlindSound_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSelectBlindSound.Click
+    Private Sub ButtonSelectBlindSound_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSelectBlindSound.Click
 
         OpenFileDialog_Sound.FileName = DataUnit.FileBlindSound
         OpenFileDialog_Sound.InitialDirectory = DataUnit.FileBlindSound
