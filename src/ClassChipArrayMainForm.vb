@@ -81,68 +81,68 @@ Public Class ClassChipArrayMainForm
     End Sub
 
     Public Function AddNewChipPanel(ByVal SamplePanel As Panel) As Panel
-        Dim Pan As New Panel
-        Dim PB As New PictureBox
-        Dim L1 As New Label
-        Dim L2 As New Label
+        Dim NewPanel As New Panel
+        Dim NewChipPic As New PictureBox
+        Dim NewLabelNoImage As New Label
+        Dim NewLabelValue As New Label
 
         ' The panel joins the list first, so Count already includes it when Left and the tags are
         ' computed below.
-        MyBase.List.Add(Pan)
-        HostPanel.Controls.Add(Pan)
+        MyBase.List.Add(NewPanel)
+        HostPanel.Controls.Add(NewPanel)
         ' Controls added earlier sit in front, so the value label and the no-image note cover the
         ' picture box.
-        Pan.Controls.Add(L2)
-        Pan.Controls.Add(L1)
-        Pan.Controls.Add(PB)
+        NewPanel.Controls.Add(NewLabelValue)
+        NewPanel.Controls.Add(NewLabelNoImage)
+        NewPanel.Controls.Add(NewChipPic)
 
-        Pan.Top = SamplePanel.Top
-        Pan.Width = SamplePanel.Width
-        Pan.Height = SamplePanel.Height
-        Pan.BackColor = SamplePanel.BackColor
+        NewPanel.Top = SamplePanel.Top
+        NewPanel.Width = SamplePanel.Width
+        NewPanel.Height = SamplePanel.Height
+        NewPanel.BackColor = SamplePanel.BackColor
         ' Panels sit 70 pixels apart, so the third panel starts at Left 140.
-        Pan.Left = (MyBase.Count - 1) * 70
-        Pan.Tag = MyBase.Count
-        Pan.Visible = True
+        NewPanel.Left = (MyBase.Count - 1) * 70
+        NewPanel.Tag = MyBase.Count
+        NewPanel.Visible = True
 
         For Each c As Control In SamplePanel.Controls
             If c.Name Is "PictureBoxChip" Then
-                PB.Size = CType(c, PictureBox).Size
-                PB.SizeMode = CType(c, PictureBox).SizeMode
-                PB.ImageLocation = ""
-                PB.Location = CType(c, PictureBox).Location
-                PB.BackColor = c.BackColor
-                PB.Tag = MyBase.Count
-                AddHandler PB.Click, AddressOf ChipPicClickHandler
+                NewChipPic.Size = CType(c, PictureBox).Size
+                NewChipPic.SizeMode = CType(c, PictureBox).SizeMode
+                NewChipPic.ImageLocation = ""
+                NewChipPic.Location = CType(c, PictureBox).Location
+                NewChipPic.BackColor = c.BackColor
+                NewChipPic.Tag = MyBase.Count
+                AddHandler NewChipPic.Click, AddressOf ChipPicClickHandler
             End If
             If c.Name Is "SampleLabelNoImage" Then
-                L1.Text = c.Text
-                L1.ForeColor = c.ForeColor
-                L1.Location = c.Location
-                L1.TextAlign = CType(c, Label).TextAlign
-                L1.Size = c.Size
-                L1.Font = c.Font
-                AddHandler L1.Click, AddressOf ChipPicLabelClickHandler
+                NewLabelNoImage.Text = c.Text
+                NewLabelNoImage.ForeColor = c.ForeColor
+                NewLabelNoImage.Location = c.Location
+                NewLabelNoImage.TextAlign = CType(c, Label).TextAlign
+                NewLabelNoImage.Size = c.Size
+                NewLabelNoImage.Font = c.Font
+                AddHandler NewLabelNoImage.Click, AddressOf ChipPicLabelClickHandler
             End If
             If c.Name Is "SampleLabelValue" Then
-                L2.Text = c.Text
-                L2.ForeColor = c.ForeColor
-                L2.Location = c.Location
-                L2.TextAlign = CType(c, Label).TextAlign
-                L2.Size = c.Size
-                L2.Font = c.Font
+                NewLabelValue.Text = c.Text
+                NewLabelValue.ForeColor = c.ForeColor
+                NewLabelValue.Location = c.Location
+                NewLabelValue.TextAlign = CType(c, Label).TextAlign
+                NewLabelValue.Size = c.Size
+                NewLabelValue.Font = c.Font
             End If
         Next
 
         ' The labels only get their tags here, and the note label needs one for its click handler.
-        PB.Tag = Count
+        NewChipPic.Tag = Count
         ' The other methods find controls by these names, so renaming them breaks those lookups.
-        PB.Name = "ChipPic"
-        L1.Tag = Count
-        L1.Name = "LabelNoImage"
-        L2.Tag = Count
-        L2.Name = "LabelValue"
+        NewChipPic.Name = "ChipPic"
+        NewLabelNoImage.Tag = Count
+        NewLabelNoImage.Name = "LabelNoImage"
+        NewLabelValue.Tag = Count
+        NewLabelValue.Name = "LabelValue"
 
-        Return Pan
+        Return NewPanel
     End Function
 End Class

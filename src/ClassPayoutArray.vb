@@ -122,14 +122,14 @@ Public Class ClassPayoutArray
         ' This subroutine creates a new payout panel object, and 
         ' sets its properties based on the properties of SamplePanel.
         ' New payout percent and prize value controls are created
-        ' as well as labels for the prize number and prize rank text.
+        ' as well as labels for the prize number and the percent sign.
         ' All properties of these controls is set based on the sample
         ' panel controls.
         ' ==============================================================
 
         Dim newPanel As New Panel
-        Dim newPanelName As New Label
-        Dim newPanelRank As New Label
+        Dim newLabelNum As New Label
+        Dim newLabelPercent As New Label
 
         Dim newUDPercent As New NumericUpDown
         Dim newTextBoxPrize As New TextBox
@@ -140,8 +140,8 @@ Public Class ClassPayoutArray
         HostPanel.Controls.Add(newPanel)
         newPanel.Controls.Add(newUDPercent)
         newPanel.Controls.Add(newTextBoxPrize)
-        newPanel.Controls.Add(newPanelName)
-        newPanel.Controls.Add(newPanelRank)
+        newPanel.Controls.Add(newLabelNum)
+        newPanel.Controls.Add(newLabelPercent)
 
         newPanel.Left = SamplePanel.Left
         newPanel.Width = SamplePanel.Width
@@ -182,21 +182,21 @@ Public Class ClassPayoutArray
             End If
 
             If control.Name Is "SampleLabelNum" Then
-                newPanelName.Text = Count.ToString
-                newPanelName.ForeColor = control.ForeColor
-                newPanelName.Location = control.Location
-                newPanelName.Size = control.Size
-                newPanelName.Font = control.Font
-                newPanelName.TextAlign = (CType(control, Label)).TextAlign
+                newLabelNum.Text = Count.ToString
+                newLabelNum.ForeColor = control.ForeColor
+                newLabelNum.Location = control.Location
+                newLabelNum.Size = control.Size
+                newLabelNum.Font = control.Font
+                newLabelNum.TextAlign = (CType(control, Label)).TextAlign
             End If
 
             If control.Name Is "SampleLabel2" Then
-                newPanelRank.Text = control.Text
-                newPanelRank.ForeColor = control.ForeColor
-                newPanelRank.Location = control.Location
-                newPanelRank.Size = control.Size
-                newPanelRank.Font = control.Font
-                newPanelRank.TextAlign = (CType(control, Label)).TextAlign
+                newLabelPercent.Text = control.Text
+                newLabelPercent.ForeColor = control.ForeColor
+                newLabelPercent.Location = control.Location
+                newLabelPercent.Size = control.Size
+                newLabelPercent.Font = control.Font
+                newLabelPercent.TextAlign = (CType(control, Label)).TextAlign
             End If
 
         Next
@@ -208,10 +208,10 @@ Public Class ClassPayoutArray
         newUDPercent.Name = "UDPercent"
         newTextBoxPrize.Tag = Count
         newTextBoxPrize.Name = "TextBoxPrize"
-        newPanelName.Tag = Count
-        newPanelName.Name = "LabelNum"
-        newPanelRank.Tag = Count
-        newPanelRank.Name = "Label2"
+        newLabelNum.Tag = Count
+        newLabelNum.Name = "LabelNum"
+        newLabelPercent.Tag = Count
+        newLabelPercent.Name = "Label2"
 
         ' The new row's percentage counts in the totals, but its prize text stays copied from the
         ' sample until CalcPayout runs for it.
