@@ -61,24 +61,24 @@ Public Class ClassBlindsArray
 	''' </summary>
 	Public Sub SetupButtonsAndPanels()
 		For i As Integer = 0 To (Count - 1)
-			CType((CType(List(i), System.Windows.Forms.Panel).Controls.Item(CType(List(i), System.Windows.Forms.Panel).Controls.IndexOfKey("LabelBlindNum"))), System.Windows.Forms.Label).Text = "Level " & (i + CDbl(CStr(1)))
+			Item(i).Controls.Item(Item(i).Controls.IndexOfKey("LabelBlindNum")).Text = "Level " & (i + 1)
 			' Four panels per row, rows 154 pixels apart. For i = 5: Top = 10 + 1 * 154 = 164.
-			CType(List(i), System.Windows.Forms.Panel).Top = CType((10 + (System.Math.Truncate(CDbl(i / 4)) * 154)), Integer)
+			Item(i).Top = 10 + (i \ 4) * 154
 			' Columns are 200 pixels apart. For i = 5: Left = 10 + (5 Mod 4) * 200 = 210.
-			CType(List(i), System.Windows.Forms.Panel).Left = CType((10 + ((i Mod 4) * 200)), Integer)
+			Item(i).Left = 10 + (i Mod 4) * 200
 			' Every Tag is rewritten to the current list index after each insert or remove. The
 			' click handlers read these Tags as positions, so this must run after any change to
 			' the list.
-			CType(List(i), System.Windows.Forms.Panel).Tag = i
+			Item(i).Tag = i
 			' Buttons
-			CType((CType(List(i), System.Windows.Forms.Panel).Controls.Item(CType(List(i), System.Windows.Forms.Panel).Controls.IndexOfKey("ButtonSub"))), System.Windows.Forms.Button).Tag = i
-			CType((CType(List(i), System.Windows.Forms.Panel).Controls.Item(CType(List(i), System.Windows.Forms.Panel).Controls.IndexOfKey("ButtonAdd"))), System.Windows.Forms.Button).Tag = i
+			Item(i).Controls.Item(Item(i).Controls.IndexOfKey("ButtonSub")).Tag = i
+			Item(i).Controls.Item(Item(i).Controls.IndexOfKey("ButtonAdd")).Tag = i
 			' Checkbox
-			CType((CType(List(i), System.Windows.Forms.Panel).Controls.Item(CType(List(i), System.Windows.Forms.Panel).Controls.IndexOfKey("CBBreak"))), System.Windows.Forms.CheckBox).Tag = i
+			Item(i).Controls.Item(Item(i).Controls.IndexOfKey("CBBreak")).Tag = i
 			' UpDowns
-			CType((CType(List(i), System.Windows.Forms.Panel).Controls.Item(CType(List(i), System.Windows.Forms.Panel).Controls.IndexOfKey("UDSmall"))), System.Windows.Forms.NumericUpDown).Tag = i
-			CType((CType(List(i), System.Windows.Forms.Panel).Controls.Item(CType(List(i), System.Windows.Forms.Panel).Controls.IndexOfKey("UDBig"))), System.Windows.Forms.NumericUpDown).Tag = i
-			CType((CType(List(i), System.Windows.Forms.Panel).Controls.Item(CType(List(i), System.Windows.Forms.Panel).Controls.IndexOfKey("UDAnte"))), System.Windows.Forms.NumericUpDown).Tag = i
+			Item(i).Controls.Item(Item(i).Controls.IndexOfKey("UDSmall")).Tag = i
+			Item(i).Controls.Item(Item(i).Controls.IndexOfKey("UDBig")).Tag = i
+			Item(i).Controls.Item(Item(i).Controls.IndexOfKey("UDAnte")).Tag = i
 
 			' -Make sure the first control has only the Add Button
 			If (i = 0) And (Count = 1) Then
@@ -212,7 +212,7 @@ Public Class ClassBlindsArray
 		NewPanel.BackgroundImage = SamplePanel.BackgroundImage
 		NewPanel.BackgroundImageLayout = SamplePanel.BackgroundImageLayout
 
-		NewPanel.Tag = CObj(Count)
+		NewPanel.Tag = Count
 
 		' Now copy all the internal objects 
 		Dim iControl As Control

@@ -46,7 +46,7 @@ Public Class ClassChipArray
         For counter As Integer = 0 To Me.List.Count - 1
             ' Adds quantity times value for each panel. For example, 20 chips at 5 add 100. The
             ' decimal product is narrowed to Integer.
-            grandtotal = grandtotal + CDec(DirectCast(Me.List(counter).Controls.Item(Me.List(counter).Controls.IndexOfKey("UDChipQuantity")), NumericUpDown).Value * DirectCast(Me.List(counter).Controls.Item(Me.List(counter).Controls.IndexOfKey("UDChipValue")), NumericUpDown).Value)
+            grandtotal = grandtotal + DirectCast(Me.List(counter).Controls.Item(Me.List(counter).Controls.IndexOfKey("UDChipQuantity")), NumericUpDown).Value * DirectCast(Me.List(counter).Controls.Item(Me.List(counter).Controls.IndexOfKey("UDChipValue")), NumericUpDown).Value
         Next
         Return grandtotal
     End Function
@@ -71,7 +71,7 @@ Public Class ClassChipArray
 
     Public Sub CalcChipTotal(index As Integer)
         ' Writes the panel subtotal, such as "$100" for 20 at 5, then pushes the new grand total.
-        DirectCast(Me.List(index).Controls.Item(Me.List(index).Controls.IndexOfKey("TextBoxTotal")), TextBox).Text = CStr("$" & CDec(DirectCast(Me.List(index).Controls.Item(Me.List(index).Controls.IndexOfKey("UDChipQuantity")), NumericUpDown).Value * DirectCast(Me.List(index).Controls.Item(Me.List(index).Controls.IndexOfKey("UDChipValue")), NumericUpDown).Value))
+        DirectCast(Me.List(index).Controls.Item(Me.List(index).Controls.IndexOfKey("TextBoxTotal")), TextBox).Text = "$" & DirectCast(Me.List(index).Controls.Item(Me.List(index).Controls.IndexOfKey("UDChipQuantity")), NumericUpDown).Value * DirectCast(Me.List(index).Controls.Item(Me.List(index).Controls.IndexOfKey("UDChipValue")), NumericUpDown).Value
         RaiseEvent GotTotal(GetGrandTotal)
     End Sub
 

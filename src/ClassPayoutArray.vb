@@ -159,11 +159,11 @@ Public Class ClassPayoutArray
             If control.Name Is "SampleUDPercent" Then
                 ' Minimum and Maximum are copied before Value, because NumericUpDown throws if
                 ' Value falls outside the range.
-                newUDPercent.Minimum = (CType(control, NumericUpDown)).Minimum
-                newUDPercent.Maximum = (CType(control, NumericUpDown)).Maximum
+                newUDPercent.Minimum = CType(control, NumericUpDown).Minimum
+                newUDPercent.Maximum = CType(control, NumericUpDown).Maximum
                 ' Value is set before the ValueChanged handler is attached. This keeps CalcPayout
                 ' from running while the controls still lack the names it looks up.
-                newUDPercent.Value = (CType(control, NumericUpDown)).Value
+                newUDPercent.Value = CType(control, NumericUpDown).Value
                 newUDPercent.Location = control.Location
                 newUDPercent.Size = control.Size
                 newUDPercent.Font = control.Font
@@ -172,7 +172,7 @@ Public Class ClassPayoutArray
             End If
 
             If control.Name Is "SampleTextBoxPrize" Then
-                newTextBoxPrize.TextAlign = (CType(control, TextBox)).TextAlign
+                newTextBoxPrize.TextAlign = CType(control, TextBox).TextAlign
                 newTextBoxPrize.ForeColor = control.ForeColor
                 newTextBoxPrize.BackColor = control.BackColor
                 newTextBoxPrize.Location = control.Location
@@ -187,7 +187,7 @@ Public Class ClassPayoutArray
                 newLabelNum.Location = control.Location
                 newLabelNum.Size = control.Size
                 newLabelNum.Font = control.Font
-                newLabelNum.TextAlign = (CType(control, Label)).TextAlign
+                newLabelNum.TextAlign = CType(control, Label).TextAlign
             End If
 
             If control.Name Is "SampleLabel2" Then
@@ -196,7 +196,7 @@ Public Class ClassPayoutArray
                 newLabelPercent.Location = control.Location
                 newLabelPercent.Size = control.Size
                 newLabelPercent.Font = control.Font
-                newLabelPercent.TextAlign = (CType(control, Label)).TextAlign
+                newLabelPercent.TextAlign = CType(control, Label).TextAlign
             End If
 
         Next

@@ -17,18 +17,18 @@ Public Class FormBlinds
         Dim iControl As Integer
 
         'Imports the data on the form
-        UpDownBlindTime.Value = CDec(DataUnit.BlindTime)
+        UpDownBlindTime.Value = DataUnit.BlindTime
         ' Assigning Value outside the control's Minimum or Maximum throws. For example, a stored
         ' blind time below 2 or above 600 fails on load.
-        UpDownWarningTime.Value = CDec(DataUnit.WarningTime)
-        UpDownBuyinDollar.Value = CDec(DataUnit.BuyinDollar)
-        UpDownBuyinChips.Value = CDec(DataUnit.BuyinChips)
-        UpDownRebuyDollar.Value = CDec(DataUnit.RebuyDollar)
-        UpDownRebuyChips.Value = CDec(DataUnit.RebuyChips)
-        UpDownRebuyLevel.Value = CDec(DataUnit.RebuyLevel)
-        UpDownAddonDollar.Value = CDec(DataUnit.AddonDollar)
-        UpDownAddonChips.Value = CDec(DataUnit.AddonChips)
-        UpDownAddonLevel.Value = CDec(DataUnit.AddonLevel)
+        UpDownWarningTime.Value = DataUnit.WarningTime
+        UpDownBuyinDollar.Value = DataUnit.BuyinDollar
+        UpDownBuyinChips.Value = DataUnit.BuyinChips
+        UpDownRebuyDollar.Value = DataUnit.RebuyDollar
+        UpDownRebuyChips.Value = DataUnit.RebuyChips
+        UpDownRebuyLevel.Value = DataUnit.RebuyLevel
+        UpDownAddonDollar.Value = DataUnit.AddonDollar
+        UpDownAddonChips.Value = DataUnit.AddonChips
+        UpDownAddonLevel.Value = DataUnit.AddonLevel
 
         'Change label colors
         For Each ctrlActual In Me.Controls

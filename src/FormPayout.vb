@@ -58,7 +58,7 @@ Public Class FormPayout
         SetupScrollBox()
         ' Payout pool is the collected money plus extra prizes minus rake; e.g. $200 collected +
         ' $50 extra - $30 rake = $220.
-        MyControlArray.PrizePool = CDec(TotalPrizePool) + UpDownAdditionalPrizes.Value - UpDownRake.Value
+        MyControlArray.PrizePool = TotalPrizePool + UpDownAdditionalPrizes.Value - UpDownRake.Value
 
         MyControlArray.CalcAllPayouts()
     End Sub
@@ -88,13 +88,13 @@ Public Class FormPayout
         TextBoxTotalPayout.Text = "$" & GrandTotalVal
         ' Green only when the allocated total equals the payout pool exactly; any shortfall or
         ' excess shows red.
-        If GrandTotalVal = CDec(TotalPrizePool) + UpDownAdditionalPrizes.Value - UpDownRake.Value Then
+        If GrandTotalVal = TotalPrizePool + UpDownAdditionalPrizes.Value - UpDownRake.Value Then
             TextBoxTotalPayout.BackColor = Color.LightGreen
         End If
-        If GrandTotalVal > CDec(TotalPrizePool) + UpDownAdditionalPrizes.Value - UpDownRake.Value Then
+        If GrandTotalVal > TotalPrizePool + UpDownAdditionalPrizes.Value - UpDownRake.Value Then
             TextBoxTotalPayout.BackColor = Color.Red
         End If
-        If GrandTotalVal < CDec(TotalPrizePool) + UpDownAdditionalPrizes.Value - UpDownRake.Value Then
+        If GrandTotalVal < TotalPrizePool + UpDownAdditionalPrizes.Value - UpDownRake.Value Then
             TextBoxTotalPayout.BackColor = Color.Red
         End If
     End Sub
@@ -102,17 +102,17 @@ Public Class FormPayout
     Private Sub SetupScrollBox()
         ' Each prize row is 26 pixels high, matching SamplePanel, so 10 prizes give a 260-pixel
         ' panel.
-        PanelScroll.Height = UDPrizeNum.Value * (26)
+        PanelScroll.Height = UDPrizeNum.Value * 26
         VScrollBar.Maximum = PanelScroll.Height
     End Sub
 
     Private Sub UpDownAdditionalPrizes_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpDownAdditionalPrizes.ValueChanged
-        MyControlArray.PrizePool = CDec(TotalPrizePool) + UpDownAdditionalPrizes.Value - UpDownRake.Value
+        MyControlArray.PrizePool = TotalPrizePool + UpDownAdditionalPrizes.Value - UpDownRake.Value
         MyControlArray.CalcAllPayouts()
     End Sub
 
     Private Sub UpDownRake_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpDownRake.ValueChanged
-        MyControlArray.PrizePool = CDec(TotalPrizePool) + UpDownAdditionalPrizes.Value - UpDownRake.Value
+        MyControlArray.PrizePool = TotalPrizePool + UpDownAdditionalPrizes.Value - UpDownRake.Value
         MyControlArray.CalcAllPayouts()
     End Sub
 

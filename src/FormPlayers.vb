@@ -866,7 +866,7 @@ Public Class FormPlayers
                 CompareResult = CInt(RowX.Cells(14).Value).CompareTo(CInt(RowY.Cells(14).Value))
             End If
 
-            Return CompareResult * 1
+            Return CompareResult
         End Function
     End Class
 
