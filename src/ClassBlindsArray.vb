@@ -110,19 +110,19 @@ Public Class ClassBlindsArray
 	End Sub
 
 	''' <summary>
-	''' Returns 1 for a checked break and 0 otherwise, matching what SetBreak accepts.
+	''' Returns ttBreak for a checked break and 0 otherwise, matching what SetBreak accepts.
 	''' </summary>
 	Public Function GetBreak(ByVal index As Integer) As Integer
 		If (DirectCast(List(index).Controls.Item(List(index).Controls.IndexOfKey("CBBreak")), CheckBox).Checked) Then
-			Return 1
+			Return TTypeBreak.ttBreak
 		Else
 			Return 0
 		End If
 	End Function
 
 	Public Sub SetBreak(ByVal index As Integer, ByVal val As Integer)
-		' Only 1 checks the box; any other value clears it.
-		If (val = 1) Then
+		' Only ttBreak checks the box; any other value clears it.
+		If (val = TTypeBreak.ttBreak) Then
 			DirectCast(List(index).Controls.Item(List(index).Controls.IndexOfKey("CBBreak")), CheckBox).Checked = True
 		Else
 			DirectCast(List(index).Controls.Item(List(index).Controls.IndexOfKey("CBBreak")), CheckBox).Checked = False
