@@ -238,14 +238,12 @@ Public Class FormPlayers
     ''' </summary>
     Private Function FindAvailablePlayerArrayIndex() As Integer
         Dim plyr As TPlayer
-        Dim I As Integer
         Dim IPlayer As Integer
 
         IPlayer = -1
         For Each plyr In Me.AllPlayersArray
             If plyr.Name = Me.ListBoxAllPlayers.Items.Item(Me.ListBoxAllPlayers.SelectedIndex) Then
-                I = Array.IndexOf(Me.AllPlayersArray, plyr)
-                IPlayer = I
+                IPlayer = Array.IndexOf(Me.AllPlayersArray, plyr)
             End If
         Next
 
